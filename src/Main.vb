@@ -1,0 +1,222 @@
+Imports System.Web
+Imports System.Web.HttpServerUtility
+Imports MySql.Data.MySqlClient
+Imports SolroDor.User_info
+Imports System.ComponentModel
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' InitializeComponent must run before any control field is used, because every WithEvents
+    ''' control is Nothing until then.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Components are released only on an explicit Dispose. During finalization the other
+        ' managed objects may already be gone.
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        ' The base form is always disposed last, whichever path is taken.
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Txt_Pranklocal As System.Windows.Forms.TextBox
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    ''' <summary>
+    ''' DoWork runs off the UI thread, so controls may only be touched from ProgressChanged or
+    ''' RunWorkerCompleted.
+    ''' </summary>
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents BrowsDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AddDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportAboutDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClearSubmitInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmb_main As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Txt_Pranklserver As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Windows Forms timers tick on the UI thread, so a slow Tick handler freezes the form.
+    ''' </summary>
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Lab_pr9 As System.Windows.Forms.Label
+    Friend WithEvents Col_no As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Wdirectory As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_category As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Type As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Rank As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Alexa As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Addedon As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AutoCheck As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+
+
+#Region "头文件声明"
+
+    ''' <summary>
+    ''' There is one counter for each rank value from 0 to 10, eleven in all. A rank outside that
+    ''' range has no counter.
+    ''' </summary>
+    Private PrankS0 As Integer
+    Private PrankS1 As Integer
+    Private PrankS2 As Integer
+    Private PrankS3 As Integer
+    Private PrankS4 As Integer
+    Private PrankS5 As Integer
+    Private PrankS6 As Integer
+    Private PrankS7 As Integer
+    Private PrankS8 As Integer
+    Private PrankS9 As Integer
+    Private PrankS10 As Integer
+
+    ''' <summary>
+    ''' This is a second set of eleven counters for ranks 0 to 10, kept apart from the PrankS set.
+    ''' </summary>
+    Private Prank0 As Integer
+    Private Prank1 As Integer
+    Private Prank2 As Integer
+    Private Prank3 As Integer
+    Private Prank4 As Integer
+    Private Prank5 As Integer
+    Private Prank6 As Integer
+    Private Prank7 As Integer
+    Private Prank8 As Integer
+    Private Prank9 As Integer
+    Private Prank10 As Integer
+
+    Private RowN As String
+    ''' <summary>
+    ''' The array has no bounds until it is ReDim'ed. Indexing it before then throws a
+    ''' NullReferenceException.
+    ''' </summary>
+    Dim descr_ar() As Object 'declar description array
+    Dim titles_ar() As Object 'declar titles array
+
+    Private PRESS_NUM As Integer
+    Private PRESS_NUM_ti As Integer
+
+    ''' <summary>
+    ''' The worker is declared without New, so it is Nothing and raises no handled events until it
+    ''' is assigned.
+    ''' </summary>
+    Private WithEvents TestWorker As BackgroundWorker
+
+    Private url As String
+    Private category As String
+    Private subcategory As String
+    Private titles As String
+    Private description As String
+    ''' <summary>
+    ''' Visual Basic names are case-insensitive, so this field shadows the form's inherited Name
+    ''' property. Inside this class, Name and Me.Name both read this string, and only MyBase.Name
+    ''' reaches the control's name.
+    ''' </summary>
+    Private name As String
+    Private email As String
+    ''' <summary>
+    ''' This starts True, unlike the other flags, which start False.
+    ''' </summary>
+    Private exitp As Boolean = True
+
+    Private Isedittime As Integer 'ISEDITTIME          'Declaration for check editing time for user info.
+
+    Private TimerCount As Integer 'Timer 1 and 2 declaration
+
+    Public ServerName As String         'Server Name Address
+    Public ConnectionString As String
+
+    ''' <summary>
+    ''' These connection objects are created with each form instance and are Public, so other code
+    ''' can share them. They are not disposed by the Dispose override.
+    ''' </summary>
+    Public cnUP As New MySqlConnection()
+    Public cmdUP As New MySqlCommand
+    Public adUP As New MySqlDataAdapter
+    Public drUP As MySqlDataReader
+    ''' <summary>
+    ''' The builder is created without an adapter. It generates insert, update and delete commands
+    ''' only after it is attached to an adapter whose select returns a primary key.
+    ''' </summary>
+    Public cmdbUP As New MySqlCommandBuilder()
+    Public sqlUP As String
+    ''' <summary>
+    ''' This is Nothing until it is assigned, so it must be filled before any element is read.
+    ''' </summary>
+    Public UrlDirec() As String
+
+    Public rowindex As Integer
+
+
+#End Region
+
+
+#Region " 监视 Internet 连接状态 "
+
+    ''' <summary>
+    ''' The field is a String, so the integer literal is stored as its text. This only compiles with
+    ''' Option Strict Off.
+    ''' </summary>
+    Dim sConnType As String = 255
+
+    ''' <summary>
+    ''' The function writes the connection name into lpszConnectionName, so the string passed must
+    ''' already be at least dwNameLen characters long. lpdwFlags receives the connection flags,
+    ''' dwReserved must be 0, and a nonzero return means a connection is present.
+    ''' </summary>
+    Private Declare Function InternetGetConnectedStateEx Lib "wininet.dll" (ByRef lpdwFlags As Integer, ByVal lpszConnectionName As String, ByVal dwNameLen As Integer, ByVal dwReserved As Integer) As Integer
+
+#End Region
+
+    ''' <summary>
+    ''' This starts False until code sets it.
+    ''' </summary>
+    Private firstChecked As Boolean
+
+End Class
