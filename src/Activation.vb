@@ -36,6 +36,16 @@ Module Activation
     Public MySqlConnectionString As String
     Public MySql As String
     Public UserMail As String
+    Public ProjectName As String = "SolroDor"
+    ''' <summary>
+    ''' True makes FrmActivation's next Load skip the licence check once.
+    ''' </summary>
+    Public loadactivation As Boolean
+    ''' <summary>
+    ''' The local directory database, closed when the licence window hands over to Main.
+    ''' </summary>
+    Public cn As New MySqlConnection
+    Public appPath As String
     ''' <summary>
     ''' Each product has a plain and an Sql member. They have separate update and version links, but
     ''' most pairs share the same error keys and product code.

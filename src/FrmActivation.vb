@@ -224,7 +224,7 @@ Public Class FrmActivation
 
         Else
 
-            NewHistory.Show()
+            Main.Show()
             Me.Dispose()
 
         End If
@@ -302,7 +302,7 @@ Public Class FrmActivation
                 PicOk.Visible = True
                 Register1(drUP.Item("Version_Id"))
 
-                NewHistory.Show()
+                Main.Show()
                 Me.Dispose()
             End If
 
@@ -421,7 +421,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    MSGReg.Show()
+                    Main.Show()
 
                 Case 6518
                     PwdEncoder.IsTrial = False
@@ -432,7 +432,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    MSGReg.Show()
+                    Main.Show()
 
 
                 Case 5826
@@ -444,7 +444,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    MSGReg.Show()
+                    Main.Show()
 
             End Select
 
@@ -855,7 +855,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    NewHistory.Show()
+                    Main.Show()
 
                 Case 6518
                     PwdEncoder.IsTrial = False
@@ -866,7 +866,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    NewHistory.Show()
+                    Main.Show()
 
 
                 Case 5826
@@ -878,7 +878,7 @@ Public Class FrmActivation
                     Me.Hide()
                     cn.Close()
                     appPath = System.AppDomain.CurrentDomain.BaseDirectory
-                    NewHistory.Show()
+                    Main.Show()
             End Select
 
         Catch EX As Exception
@@ -982,7 +982,7 @@ Public Class FrmActivation
                     PwdEncoder.IsAdvanced = False
                     PwdEncoder.MyVersion = PwdEncoder.Version_Type.Basic
                     Me.Hide()
-                    MSGReg.Show()
+                    Main.Show()
 
                 Case 6518
                     PwdEncoder.IsTrial = False
@@ -991,7 +991,7 @@ Public Class FrmActivation
                     PwdEncoder.IsAdvanced = False
                     PwdEncoder.MyVersion = PwdEncoder.Version_Type.Standard
                     Me.Hide()
-                    MSGReg.Show()
+                    Main.Show()
 
 
                 Case 5826
@@ -1001,7 +1001,7 @@ Public Class FrmActivation
                     PwdEncoder.IsAdvanced = True
                     PwdEncoder.MyVersion = PwdEncoder.Version_Type.Advanced
                     Me.Hide()
-                    MSGReg.Show()
+                    Main.Show()
 
             End Select
 
@@ -1115,10 +1115,10 @@ Public Class FrmActivation
                 PwdEncoder.MyVersion = PwdEncoder.Version_Type.Trial
 
 
-                NewHistory.Show()
+                Main.Show()
                 Me.Dispose()
             Else
-                NewHistory.Show()
+                Main.Show()
                 Me.Dispose()
             End If
         Catch EX As Exception

@@ -1,0 +1,108 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the licence window the way the program does (My.MyApplication's OnCreateMainForm), on a
+''' licence registry emptied first, and closes every window the test left open.
+''' </summary>
+Friend Class Start
+    Inherits SolroDor.My.MyApplication
+
+    Public Shared Function LicenceWindow() As FrmActivation
+        Dim app As New Start
+        app.OnCreateMainForm()
+        Dim window As FrmActivation = app.MainForm
+        window.Show()
+        Return window
+    End Function
+
+    Public Shared Sub FreshMachine()
+        CloseAll()
+        Using software As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE")
+            For Each key As String In {"ErrorActPGR", "DATATYPEPGR", "SYSTEM_DATE_DIFFPGR"}
+                software.DeleteSubKeyTree(key, False)
+            Next
+        End Using
+        PwdEncoder.IsTrial = False
+        PwdEncoder.IsBasic = False
+    End Sub
+
+    Public Shared Sub CloseAll()
+        For Each window As Form In Application.OpenForms.Cast(Of Form).ToList
+            window.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+
+    Public Shared Function MainIsOpen() As Boolean
+        Return Application.OpenForms.OfType(Of Main).Any(Function(w) w.Visible)
+    End Function
+
+    ''' <summary>Sets a licence value as an earlier run would have left it.</summary>
+    Public Shared Sub SetValue(ByVal key As String, ByVal name As String, ByVal value As Object)
+        Using k As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\" & key)
+            k.SetValue(name, value)
+        End Using
+    End Sub
+
+    Public Shared Function GetValue(ByVal key As String, ByVal name As String) As Object
+        Using k As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & key)
+            Return If(k Is Nothing, Nothing, k.GetValue(name))
+        End Using
+    End Function
+
+    ''' <summary>Waits for the browser stand-in (stubs/xdg-open on PATH) to log a URL.</summary>
+    Public Shared Function Browsed(ByVal action As Action) As String
+        Dim log As String = IO.Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", log)
+        action()
+        For i As Integer = 1 To 100
+            Dim text As String = IO.File.ReadAllText(log).Trim()
+            If text <> "" Then Return text
+            Threading.Thread.Sleep(50)
+        Next
+        Return ""
+    End Function
+End Class
+
+''' <summary>
+''' Answers the modal boxes (MsgBox, InputBox) that the code under test opens, so that no test
+''' blocks on one, and records their texts. An InputBox gets Answer typed in.
+''' </summary>
+Friend Class Dialogs
+    Implements IDisposable
+
+    Public ReadOnly Texts As New List(Of String)
+    Private ReadOnly Answer As String
+    Private WithEvents Watch As New Timer With {.Interval = 50}
+
+    Public Sub New(Optional ByVal answer As String = "")
+        Me.Answer = answer
+        Watch.Start()
+    End Sub
+
+    Public ReadOnly Property All As String
+        Get
+            Return String.Join(" | ", Texts)
+        End Get
+    End Property
+
+    Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+            Dim message As FieldInfo = box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If message IsNot Nothing Then Texts.Add(CStr(message.GetValue(box)))
+            For Each prompt As Label In box.Controls.OfType(Of Label)
+                Texts.Add(prompt.Text)
+            Next
+            For Each input As TextBox In box.Controls.OfType(Of TextBox)
+                input.Text = Answer
+            Next
+            box.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Dispose()
+    End Sub
+End Class
