@@ -241,9 +241,8 @@ Module Activation
         ' Closing first guarantees the State check below is always true, so Open never runs on a
         ' connection that is already open. Calling Close on a closed connection does nothing.
         cnUP.Close()
-        ' Connection Timeout is in seconds, so 5000000 allows about 57.9 days before a connect
-        ' attempt gives up.
-        ConnectionString = "Server=203.0.113.10;Database=activationdb;Uid=<DB_USER>;Pwd=<DB_PASSWORD>;Connection Timeout=5000000;"
+        ' The activation server is named by the setting "Activation" in App.config.
+        ConnectionString = ConfigurationManager.ConnectionStrings("Activation").ConnectionString
         If cnUP.State = ConnectionState.Closed Then
             cnUP.ConnectionString = ConnectionString
             cnUP.Open()

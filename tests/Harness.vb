@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports MySql.Data.MySqlClient
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -49,6 +50,19 @@ Friend Class Start
     Public Shared Function GetValue(ByVal key As String, ByVal name As String) As Object
         Using k As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\" & key)
             Return If(k Is Nothing, Nothing, k.GetValue(name))
+        End Using
+    End Function
+
+    ''' <summary>Runs sql on the database of the App.config setting, with values as @0, @1, ...</summary>
+    Public Shared Function Query(ByVal setting As String, ByVal sql As String, ParamArray values() As Object) As Object
+        Using cn As New MySqlConnection(ConfigurationManager.ConnectionStrings(setting).ConnectionString)
+            cn.Open()
+            Using cmd As New MySqlCommand(sql, cn)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@" & i, values(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
         End Using
     End Function
 
