@@ -39,5 +39,7 @@ SQL
   mariadb -uroot "$database" < "$2"
 }
 database Activation stubs/activationdb.sql
+database Local db/solrodor.sql
+database Online db/solrodor.sql
 
 dotnet build tests/SolroDor.Tests.vbproj -nologo -v q

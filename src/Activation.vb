@@ -44,7 +44,7 @@ Module Activation
     ''' <summary>
     ''' The local directory database, closed when the licence window hands over to Main.
     ''' </summary>
-    Public cn As New MySqlConnection
+    Public cn As New MySqlConnection(ConfigurationManager.ConnectionStrings("Local").ConnectionString)
     Public appPath As String
     ''' <summary>
     ''' Each product has a plain and an Sql member. They have separate update and version links, but

@@ -219,4 +219,152 @@ Partial Public Class Main
     ''' </summary>
     Private firstChecked As Boolean
 
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ConnectionString = ConfigurationManager.ConnectionStrings("Online").ConnectionString
+        cnUP.ConnectionString = ConnectionString
+        MainGrid.AutoGenerateColumns = False
+        RadioButton1.Checked = True
+        Button13_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Closing Main ends the program, also when FrmActivation is only hidden. exitp is cleared first,
+    ''' because Application.Exit raises FormClosing on Main again.
+    ''' </summary>
+    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If exitp = True Then
+            exitp = False
+            System.Windows.Forms.Application.Exit()
+        End If
+    End Sub
+
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+        If RadioButton1.Checked = True Then ShowDirectories(False)
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        If RadioButton2.Checked = True Then ShowDirectories(True)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the grid with the directories of the local (cn) or the online (cnUP) database; with a
+    ''' rank, only those of that PageRank.
+    ''' </summary>
+    Private Sub ShowDirectories(ByVal online As Boolean, Optional ByVal rank As String = Nothing)
+        sqlUP = "SELECT Site_ID, Url, Cat, Type, Prank, Arank, AddON FROM sites"
+        If rank IsNot Nothing Then sqlUP &= " WHERE Prank = @rank"
+        adUP = New MySqlDataAdapter(sqlUP, If(online, cnUP, cn))
+        adUP.SelectCommand.Parameters.AddWithValue("@rank", rank)
+        Dim directories As New DataTable
+        adUP.Fill(directories)
+        MainGrid.DataSource = directories
+    End Sub
+
+    Private Sub btn_check_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_check.Click
+        If Com_PRCheck.SelectedIndex = -1 Then
+            MsgBox("Please select a PageRank", MsgBoxStyle.Exclamation, ProjectName)
+            Exit Sub
+        End If
+        ShowDirectories(RadioButton2.Checked, Com_PRCheck.Text)
+    End Sub
+
+    Private Sub Labspr5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Labspr5.Click
+        ShowDirectories(True, "5")
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button13.Click
+        If BG.IsBusy Then Exit Sub
+        PictureBox1.Visible = True
+        Timer3.Start()
+        BG.RunWorkerAsync()
+    End Sub
+
+    Private Sub Timer3_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer3.Tick
+        If ProgressBar1.Value >= ProgressBar1.Maximum Then ProgressBar1.Value = ProgressBar1.Minimum
+        ProgressBar1.PerformStep()
+    End Sub
+
+    ''' <summary>
+    ''' Counts the directories of each PageRank 0 to 10, local into Prank0..10 and online into
+    ''' PrankS0..10, on connections of its own. The result tells whether the online database answered.
+    ''' </summary>
+    Private Sub BG_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BG.DoWork
+        Dim ranks() As Integer = CountRanks(ConfigurationManager.ConnectionStrings("Local").ConnectionString)
+        Prank0 = ranks(0)
+        Prank1 = ranks(1)
+        Prank2 = ranks(2)
+        Prank3 = ranks(3)
+        Prank4 = ranks(4)
+        Prank5 = ranks(5)
+        Prank6 = ranks(6)
+        Prank7 = ranks(7)
+        Prank8 = ranks(8)
+        Prank9 = ranks(9)
+        Prank10 = ranks(10)
+        Try
+            ranks = CountRanks(ConnectionString)
+        Catch ex As MySqlException
+            e.Result = False
+            Exit Sub
+        End Try
+        PrankS0 = ranks(0)
+        PrankS1 = ranks(1)
+        PrankS2 = ranks(2)
+        PrankS3 = ranks(3)
+        PrankS4 = ranks(4)
+        PrankS5 = ranks(5)
+        PrankS6 = ranks(6)
+        PrankS7 = ranks(7)
+        PrankS8 = ranks(8)
+        PrankS9 = ranks(9)
+        PrankS10 = ranks(10)
+        e.Result = True
+    End Sub
+
+    Private Shared Function CountRanks(ByVal connectionString As String) As Integer()
+        Dim ranks(10) As Integer
+        Using connection As New MySqlConnection(connectionString)
+            connection.Open()
+            Dim cmd As New MySqlCommand("SELECT Prank, COUNT(*) FROM sites WHERE Prank BETWEEN 0 AND 10 GROUP BY Prank", connection)
+            Using dr As MySqlDataReader = cmd.ExecuteReader()
+                While dr.Read
+                    ranks(dr(0)) = dr(1)
+                End While
+            End Using
+        End Using
+        Return ranks
+    End Function
+
+    Private Sub BG_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BG.RunWorkerCompleted
+        Timer3.Stop()
+        PictureBox1.Visible = False
+        LabLpr0.Text = Prank0
+        LabLpr1.Text = Prank1
+        LabLpr2.Text = Prank2
+        LabLpr3.Text = Prank3
+        LabLpr4.Text = Prank4
+        LabLpr5.Text = Prank5
+        LabLpr6.Text = Prank6
+        LabLpr7.Text = Prank7
+        LabLpr8.Text = Prank8
+        LabLpr9.Text = Prank9
+        LabLpr10.Text = Prank10
+        LabLTotal.Text = Prank0 + Prank1 + Prank2 + Prank3 + Prank4 + Prank5 + Prank6 + Prank7 + Prank8 + Prank9 + Prank10
+        Label4.Visible = e.Result
+        RadioButton2.Visible = e.Result
+        If e.Result = False Then Exit Sub
+        Labspr0.Text = PrankS0
+        Labspr1.Text = PrankS1
+        Labspr2.Text = PrankS2
+        Labspr3.Text = PrankS3
+        Labspr4.Text = PrankS4
+        Labspr5.Text = PrankS5
+        Labspr6.Text = PrankS6
+        Labspr7.Text = PrankS7
+        Labspr8.Text = PrankS8
+        Labspr9.Text = PrankS9
+        Labspr10.Text = PrankS10
+        LabsTotal.Text = PrankS0 + PrankS1 + PrankS2 + PrankS3 + PrankS4 + PrankS5 + PrankS6 + PrankS7 + PrankS8 + PrankS9 + PrankS10
+    End Sub
+
 End Class

@@ -29,7 +29,32 @@ Friend Class Start
         PwdEncoder.IsBasic = False
     End Sub
 
+    ''' <summary>Opens Main as a trial start does, and waits for its PageRank count.</summary>
+    Public Shared Function MainWindow() As Main
+        FreshMachine()
+        LicenceWindow().BtnTrial.PerformClick()
+        Return Counted(Application.OpenForms.OfType(Of Main).Single)
+    End Function
+
+    ''' <summary>Pumps messages until Main's PageRank count (BG) has written its labels.</summary>
+    Public Shared Function Counted(ByVal window As Main) As Main
+        Dim until As Date = Now.AddSeconds(20)
+        While (window.BG.IsBusy OrElse window.PictureBox1.Visible) AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Return window
+    End Function
+
+    ''' <summary>Clicks a control that has no PerformClick, such as a Label.</summary>
+    Public Shared Sub Click(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
     Public Shared Sub CloseAll()
+        For Each window As Main In Application.OpenForms.OfType(Of Main).ToList
+            Counted(window)
+        Next
         For Each window As Form In Application.OpenForms.Cast(Of Form).ToList
             window.Dispose()
         Next
