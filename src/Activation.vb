@@ -71,9 +71,6 @@ Module Activation
     ''' </summary>
     Public Sub loadActivationData()
         MacAddress = getMacAddress()
-        ' This reads ProductCode before the Select overwrites it. MyVersionId therefore holds the
-        ' code left by an earlier assignment, not the one set below for the chosen product.
-        MyVersionId = PwdEncoder.ProductCode
         ' SoftName defaults to ClinicGate if it is never assigned, since an enum field starts at
         ' zero.
         Select Case SoftName
@@ -135,8 +132,6 @@ Module Activation
                 SYSTEM_DATE_DIFF = "SYSTEM_DATE_DIFFV_a"
                 Softwarelink = "http://www.vendor-portal.example/software/veterinary_practice_software"
                 VersionURL = "http://www.vendor-portal.example/latestupdate/vversion.txt"
-                ' This runs before ProductCode is reassigned two lines down, so it repeats the
-                ' value read at the top of the method.
                 MyVersionId = PwdEncoder.ProductCode
                 CodeMultiplyAdvance = 7
                 CodeMultiplStander = 6
@@ -225,6 +220,8 @@ Module Activation
                 CodeMultiplybasic = 1
 
         End Select
+        ' The version id is the code of the chosen product, so it is read once the Select set it.
+        MyVersionId = PwdEncoder.ProductCode
 
     End Sub
     ''' <summary>

@@ -225,6 +225,79 @@ Partial Public Class Main
         MainGrid.AutoGenerateColumns = False
         RadioButton1.Checked = True
         Button13_Click(sender, e)
+        Timer4.Start()
+    End Sub
+
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        Timer4.Stop()
+        CheckUpdate(True)
+    End Sub
+
+    Private Sub Label8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label8.Click
+        CheckUpdate(False)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the latest version id from VersionURL and compares it with MyVersionId; a different one
+    ''' pops PopupNotifier1 up. Silent, it says nothing when the version is current or the server
+    ''' can't be reached.
+    ''' </summary>
+    Private Sub CheckUpdate(ByVal silent As Boolean)
+        Dim latest As String
+        Try
+            latest = New System.Net.WebClient().DownloadString(VersionURL).Trim
+        Catch ex As System.Net.WebException
+            If silent = False Then MsgBox("The update server can't be reached, please try again later.", MsgBoxStyle.Exclamation, ProjectName)
+            Exit Sub
+        End Try
+        same_Version = (latest = CStr(MyVersionId))
+        IsUpdateP = Not same_Version
+        If IsUpdateP = True Then
+            PopupNotifier1.Popup()
+        ElseIf silent = False Then
+            MsgBox("You have the latest version of " & ProjectName & ".", MsgBoxStyle.Information, ProjectName)
+        End If
+    End Sub
+
+    Private Sub PopupNotifier1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupNotifier1.Click
+        Process.Start(UpdateLink)
+    End Sub
+
+    Private Sub Timer4_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Disposed
+        PopupNotifier1.Hide()
+    End Sub
+
+    Private Sub Timer3_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer3.Disposed
+        ProgressBar1.Value = ProgressBar1.Minimum
+        PictureBox1.Visible = False
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        MsgBox(ProjectName & vbCrLf & "Version " & MyVersionId & vbCrLf & "Licence: " & PwdEncoder.MyVersion.ToString, MsgBoxStyle.Information, "About " & ProjectName)
+    End Sub
+
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click, Label6.Click
+        Process.Start(Softwarelink)
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
+        Process.Start("http://solrodor.example/page/pagerank-checker/")
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Process.Start("http://solrodor.example/page/backlinks-checker/")
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.Click
+        Process.Start("http://solrodor.example/page/buy-backlinks/")
+    End Sub
+
+    Private Sub Button17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button17.Click
+        Process.Start("http://solrodor.example/page/youtube-video-directory/")
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+        Process.Start("http://solrodor.example/")
     End Sub
 
     ''' <summary>

@@ -10,6 +10,20 @@ Imports MySql.Data.MySqlClient
 Friend Class Start
     Inherits SolroDor.My.MyApplication
 
+    Public Const PortalPort As Integer = 8932
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & PortalPort)
+    End Sub
+
+    ''' <summary>Starts the vendor portal stand-in with a version file that says version.</summary>
+    Public Shared Function Portal(ByVal version As String) As Portal.Portal
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "latestupdate"))
+        IO.File.WriteAllText(IO.Path.Combine(folder, "latestupdate", "SGVersion.txt"), version & vbLf)
+        Return New Portal.Portal(folder, PortalPort)
+    End Function
+
     Public Shared Function LicenceWindow() As FrmActivation
         Dim app As New Start
         app.OnCreateMainForm()
