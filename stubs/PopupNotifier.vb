@@ -27,12 +27,6 @@ Public Class PopupNotifier
 
     Private WithEvents PopupForm As Form
 
-    Public ReadOnly Property Visible As Boolean
-        Get
-            Return PopupForm IsNot Nothing AndAlso PopupForm.Visible
-        End Get
-    End Property
-
     Public Sub Popup()
         Hide()
         PopupForm = New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .TopMost = True,

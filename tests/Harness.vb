@@ -16,12 +16,12 @@ Friend Class Start
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & PortalPort)
     End Sub
 
-    ''' <summary>Starts the vendor portal stand-in with a version file that says version.</summary>
-    Public Shared Function Portal(ByVal version As String) As Portal.Portal
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "latestupdate"))
-        IO.File.WriteAllText(IO.Path.Combine(folder, "latestupdate", "SGVersion.txt"), version & vbLf)
-        Return New Portal.Portal(folder, PortalPort)
+    ''' <summary>Starts the vendor portal stand-in serving one file, text at path.</summary>
+    Public Shared Function Portal(ByVal path As String, ByVal text As String) As Portal.Portal
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N"), path)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.WriteAllText(file, text & vbLf)
+        Return New Portal.Portal(file.Substring(0, file.Length - path.Length), PortalPort)
     End Function
 
     Public Shared Function LicenceWindow() As FrmActivation

@@ -107,4 +107,17 @@ Public Class LicenceTests
         window.RDDemo.Checked = True
         Assert.False(window.GrpPur.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub GetIPstringReadsTheSerialOutOfAPage()
+        Dim window As FrmActivation = Start.LicenceWindow()
+        Dim page As String = "<h1>Br><font color=Yellow> Your serial # is<Br><font color=Yellow>ABCD-EFGH-IJKL-MNOP-JBNA08</h1>"
+        Dim server As Portal.Portal = Start.Portal("serial.html", page)
+        Try
+            Assert.Equal("ABCD-EFGH-IJKL-MNOP-JBNA08", window.getIPstring("http://www.vendor-portal.example/serial.html"))
+        Finally
+            server.Stop()
+        End Try
+        Assert.Equal("Unable to get IP.", window.getIPstring("http://www.vendor-portal.example/serial.html"))
+    End Sub
 End Class

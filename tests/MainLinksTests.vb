@@ -24,10 +24,10 @@ Public Class MainLinksTests
 
     <Fact>
     Public Sub ANewVersionPopsUpAfterStartAndTheNoticeOpensTheUpdateLink()
-        Server = Start.Portal("2526")
+        Server = Start.Portal("latestupdate/SGVersion.txt", "2526")
         Dim window As Main = Start.MainWindow()
         Wait()
-        Assert.True(window.PopupNotifier1.Visible)
+        Assert.NotNull(Popup(window))
         Assert.True(IsUpdateP)
         Assert.False(same_Version)
         Assert.Equal("http://www.vendor-portal.example/latestupdate/SGUpdate.txt",
@@ -38,14 +38,14 @@ Public Class MainLinksTests
 
     <Fact>
     Public Sub UpdateSoftwareSaysWhenTheVersionIsCurrent()
-        Server = Start.Portal("2525")
+        Server = Start.Portal("latestupdate/SGVersion.txt", "2525")
         Dim window As Main = Start.MainWindow()
         Using boxes As New Dialogs
             Start.Click(window.Label8)
             Assert.Contains("You have the latest version of SolroDor", boxes.All)
         End Using
         Assert.True(same_Version)
-        Assert.False(window.PopupNotifier1.Visible)
+        Assert.Null(Popup(window))
     End Sub
 
     <Fact>
@@ -56,7 +56,7 @@ Public Class MainLinksTests
             Assert.Equal("", boxes.All)
             Start.Click(window.Label8)
             Assert.Contains("can't be reached", boxes.All)
-            Assert.False(window.PopupNotifier1.Visible)
+            Assert.Null(Popup(window))
         End Using
     End Sub
 
