@@ -226,6 +226,11 @@ Partial Public Class Main
         RadioButton1.Checked = True
         Button13_Click(sender, e)
         Timer4.Start()
+        ' Mono stacks the lower panel's labels and filter under ToolStrip1, which it lays out 380 pixels
+        ' high; bringing the labels to the front restacks the panel above it.
+        For Each control As Label In SplitContainer1.Panel2.Controls.OfType(Of Label).ToList
+            control.BringToFront()
+        Next
     End Sub
 
     Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
