@@ -228,8 +228,8 @@ Partial Public Class Main
         Timer4.Start()
         ' Mono stacks the lower panel's labels and filter under ToolStrip1, which it lays out 380 pixels
         ' high; bringing the labels to the front restacks the panel above it.
-        For Each control As Label In SplitContainer1.Panel2.Controls.OfType(Of Label).ToList
-            control.BringToFront()
+        For Each panelLabel As Label In SplitContainer1.Panel2.Controls.OfType(Of Label).ToList
+            panelLabel.BringToFront()
         Next
     End Sub
 
