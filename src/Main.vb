@@ -326,7 +326,8 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Fills the grid with the directories of the local (cn) or the online (cnUP) database; with a
-    ''' rank, only those of that PageRank.
+    ''' rank, only those of that PageRank. A database that doesn't answer is said and leaves the grid
+    ''' empty.
     ''' </summary>
     Private Sub ShowDirectories(ByVal online As Boolean, Optional ByVal rank As String = Nothing)
         sqlUP = "SELECT Site_ID, Url, Cat, Type, Prank, Arank, AddON FROM sites"
@@ -334,7 +335,11 @@ Partial Public Class Main
         adUP = New MySqlDataAdapter(sqlUP, If(online, cnUP, cn))
         adUP.SelectCommand.Parameters.AddWithValue("@rank", rank)
         Dim directories As New DataTable
-        adUP.Fill(directories)
+        Try
+            adUP.Fill(directories)
+        Catch ex As MySqlException
+            MsgBox("The database can't be reached, please try again later.", MsgBoxStyle.Exclamation, ProjectName)
+        End Try
         MainGrid.DataSource = directories
     End Sub
 

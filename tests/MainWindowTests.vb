@@ -69,12 +69,20 @@ Public Class MainWindowTests
         Assert.Equal("5", window.LabLTotal.Text)
         Assert.False(window.Timer3.Enabled)
 
+        window.RadioButton2.Checked = True
         window.ConnectionString = "Server=127.0.0.1;Port=1;Database=solrodor_online;Uid=solrodor;Pwd=solrodor;"
+        window.cnUP.ConnectionString = window.ConnectionString
         window.Button13.PerformClick()
         Start.Counted(window)
         Assert.False(window.Label4.Visible)
         Assert.False(window.RadioButton2.Visible)
         Assert.Equal("5", window.LabLTotal.Text)
+        window.Com_PRCheck.SelectedItem = "5"
+        Using boxes As New Dialogs
+            window.btn_check.PerformClick()
+            Assert.Contains("The database can't be reached", boxes.All)
+        End Using
+        Assert.Empty(Urls(window))
     End Sub
 
     <Fact>
