@@ -1,7 +1,5 @@
 Imports System.Web
-Imports System.Web.HttpServerUtility
 Imports MySql.Data.MySqlClient
-Imports SolroDor.User_info
 Imports System.ComponentModel
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
