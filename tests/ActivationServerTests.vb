@@ -1,4 +1,4 @@
-''' <summary>Jobs L4, L5 and L6 against the activation server's stand-in (stubs/activationdb.sql).</summary>
+''' <summary>Online registration and re-validation against the activation server's stand-in (stubs/activationdb.sql).</summary>
 Public Class ActivationServerTests
     Implements IDisposable
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs L1, L2, L3 and L7: the licence window on this machine.</summary>
+''' <summary>The licence window on this machine: first start, trial, serial checks and the order page.</summary>
 Public Class LicenceTests
     Implements IDisposable
 

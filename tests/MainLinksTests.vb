@@ -1,4 +1,4 @@
-''' <summary>Jobs M5, M6 and M7: the update check against the vendor portal stand-in, About, Help and links.</summary>
+''' <summary>The update check against the vendor portal stand-in, About, Help and links.</summary>
 Public Class MainLinksTests
     Implements IDisposable
 

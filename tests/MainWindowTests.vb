@@ -1,4 +1,4 @@
-''' <summary>Jobs M1, M2, M3, M4 and M8: Main against the local and the online directory database.</summary>
+''' <summary>Main against the local and the online directory database.</summary>
 Public Class MainWindowTests
     Implements IDisposable
 
